@@ -510,6 +510,7 @@ Public Class ClassPrg
                 br.ReadString()
                 For i As Integer = 0 To (31 * 12 - 1)
                     br.ReadString()
+                    If Left(version, 2) <> "1." Then br.ReadInt32()
                 Next
 
                 br.ReadString()
@@ -651,6 +652,129 @@ Public Class ClassPrg
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Writes the calendar file that Load reads, field for field, under the current version.
+    ''' </summary>
+    Sub Save(ByVal filename As String)
+        Try
+            Dim file As New IO.FileStream(filename, IO.FileMode.Create, IO.FileAccess.Write)
+            Dim bw As New IO.BinaryWriter(file)
+            bw.Write(My.Settings.Programmversion)
+
+            'Basis Speichern
+            bw.Write(My.Settings.SeiteRandLinks)
+            bw.Write(My.Settings.SeiteRandOben)
+            bw.Write(My.Settings.SeiteRandRechts)
+            bw.Write(My.Settings.SeiteRandUnten)
+            bw.Write(CDec(My.Settings.Jahr))
+            bw.Write(CInt(My.Settings.Land))
+            bw.Write(My.Settings.TermineAnzeigen)
+            bw.Write(ClassKalender.Titel)
+            bw.Write(ClassKalender.Fußzeile)
+            For i As Integer = 1 To 12
+                For j As Integer = 1 To 31
+                    bw.Write(ClassKalender.termin(i, j) & "")
+                    bw.Write(ClassKalender.terminFarbeHintergrund(i, j).ToArgb)
+                Next
+            Next
+
+            For i As Short = 1 To 12
+                bw.Write(ClassKalender.BildFile(i) & "")
+            Next
+            For i As Short = 1 To 12
+                bw.Write(ClassKalender.BildTitel(i) & "")
+            Next
+
+            bw.Write(My.Settings.DruckAusgleichX)
+            bw.Write(My.Settings.DruckAusgleichY)
+
+            'Feiertage
+            bw.Write(My.Settings.FeiertagAdvent)
+            bw.Write(My.Settings.FeiertagAllerheiligen)
+            bw.Write(My.Settings.FeiertagAnzeigen)
+            bw.Write(My.Settings.FeiertagAschermittwoch)
+            bw.Write(My.Settings.FeiertagBußundBettag)
+            bw.Write(My.Settings.FeiertagChristiHimmelfahrt)
+            bw.Write(My.Settings.FeiertagFronleichnam)
+            bw.Write(My.Settings.FeiertagHeiligabend)
+            bw.Write(My.Settings.FeiertagHeiligeDreiKönige)
+            bw.Write(My.Settings.FeiertagKarfreitag)
+            bw.Write(My.Settings.FeiertagMaifeiertag)
+            bw.Write(My.Settings.FeiertagMariaHimmelfahrt)
+            bw.Write(My.Settings.FeiertagMuttertag)
+            bw.Write(My.Settings.FeiertagNeujahr)
+            bw.Write(My.Settings.FeiertagOstermontag)
+            bw.Write(My.Settings.FeiertagOstersonntag)
+            bw.Write(My.Settings.FeiertagPfingstmontag)
+            bw.Write(My.Settings.FeiertagPfingstsonntag)
+            bw.Write(My.Settings.FeiertagReformationstag)
+            bw.Write(My.Settings.FeiertagRosenmontag)
+            bw.Write(My.Settings.FeiertagSilvester)
+            bw.Write(My.Settings.FeiertagTagDerDeutschenEinheit)
+            bw.Write(My.Settings.FeiertagValentinstag)
+            bw.Write(My.Settings.FeiertagWeihnachtsfeiertag1)
+            bw.Write(My.Settings.FeiertagWeihnachtsfeiertag2)
+            bw.Write(My.Settings.FeiertagWeißerSonntag)
+            bw.Write(My.Settings.FeiertagFaschingsdienstag)
+
+            bw.Write(My.Settings.Hintergrundfarbe.ToArgb)
+            bw.Write(My.Settings.HintergrundBild)
+            bw.Write(My.Settings.HintergrundTransparenz)
+
+            For i As Integer = 0 To 100
+                WriteFont(bw, kal(i).FontBildUnterschrift)
+                WriteFont(bw, kal(i).FontDatumZahl)
+                WriteFont(bw, kal(i).FontFeiertag)
+                WriteFont(bw, kal(i).FontFußzeile)
+                WriteFont(bw, kal(i).FontMonat)
+                WriteFont(bw, kal(i).FontTermin)
+                WriteFont(bw, kal(i).FontTitel)
+                WriteFont(bw, kal(i).FontDatumWochentag)
+                WriteFont(bw, kal(i).FontWochennummer)
+
+                bw.Write(kal(i).FarbeBildUnterschrift.ToArgb)
+                bw.Write(kal(i).FarbeDatum.ToArgb)
+                bw.Write(kal(i).FarbeDatumSo.ToArgb)
+                bw.Write(kal(i).FarbeFeiertag.ToArgb)
+                bw.Write(kal(i).FarbeFußzeile.ToArgb)
+                bw.Write(kal(i).FarbeMonat.ToArgb)
+                bw.Write(kal(i).FarbeTermin.ToArgb)
+                bw.Write(kal(i).FarbeTitel.ToArgb)
+                bw.Write(kal(i).FarbeWochennummer.ToArgb)
+                bw.Write(kal(i).BildFarbeRahmen.ToArgb)
+                bw.Write(kal(i).BildRahmenStärke)
+                bw.Write(kal(i).BildRand)
+                bw.Write(kal(i).BildFarbeSchatten.ToArgb)
+                bw.Write(kal(i).BildSchattenStärke)
+                bw.Write(kal(i).RahmenStärke)
+                bw.Write(kal(i).FarbeRahmen.ToArgb)
+                bw.Write(kal(i).SchattenStärke)
+                bw.Write(kal(i).FarbeSchatten.ToArgb)
+                bw.Write(kal(i).FarbeBox1.ToArgb)
+                bw.Write(kal(i).FarbeBox2.ToArgb)
+                bw.Write(kal(i).FarbeBoxSonntag.ToArgb)
+                bw.Write(kal(i).FarbeBoxTermin.ToArgb)
+                bw.Write(kal(i).FarbeDatumSa.ToArgb)
+                bw.Write(kal(i).FarbeBoxSa.ToArgb)
+                bw.Write(kal(i).FarbeWochentag.ToArgb)
+                bw.Write(kal(i).Transparenz)
+                bw.Write(kal(i).Spalten)
+                bw.Write(kal(i).Höhe)
+                bw.Write(kal(i).Breite)
+                bw.Write(kal(i).PaintWochentagOben)
+                bw.Write(kal(i).PaintMonat)
+                bw.Write(kal(i).PaintTerminText)
+                bw.Write(kal(i).Querformat)
+                bw.Write(kal(i).Seitenanzahl)
+            Next
+
+            file.Close()
+
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
     Sub LoadLeer(ByVal b As IO.BinaryReader)
         Dim l As Int32
         l = b.ReadInt32
@@ -783,7 +907,7 @@ Public Class ClassPrg
         Dim xml As New XmlDocument()
         Try
             xml.XmlResolver = Nothing
-            xml.Load("http://www.vendor.example/download/version.xml")
+            xml.Load(My.Settings.UpdateServer & "version.xml")
             Dim r As New XmlNodeReader(xml)
             prgName = My.Settings.Programmname
             For i As Integer = 1 To Len(My.Settings.Programmversion)
@@ -840,7 +964,7 @@ Public Class ClassPrg
             If prg.vollversion = True Then
                 Dim xml2 As New XmlDocument()
                 xml2.XmlResolver = Nothing
-                xml2.Load("http://www.vendor.example/download/vliste.xml")
+                xml2.Load(My.Settings.UpdateServer & "vliste.xml")
                 Dim r2 As New XmlNodeReader(xml2)
                 My.Settings.NichtGezahlt = False
                 Do While r2.ReadToFollowing("Nr")

@@ -817,9 +817,9 @@ Partial Class FormEinstellungen
         'CheckBox24
         '
         Me.CheckBox24.AutoSize = True
-        Me.CheckBox24.Checked = My.MySettings.Default.FeiertagWeihnachtsfeiertag1
+        Me.CheckBox24.Checked = My.MySettings.Default.FeiertagWeihnachtsfeiertag2
         Me.CheckBox24.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.CheckBox24.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "FeiertagWeihnachtsfeiertag1", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.CheckBox24.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "FeiertagWeihnachtsfeiertag2", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.CheckBox24.Location = New System.Drawing.Point(188, 276)
         Me.CheckBox24.Name = "CheckBox24"
         Me.CheckBox24.Size = New System.Drawing.Size(130, 17)
