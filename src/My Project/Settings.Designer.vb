@@ -589,28 +589,22 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("SFFixFotokalender")> _
-        Public Property Programmname() As String
+        Public ReadOnly Property Programmname() As String
             Get
                 Return CType(Me("Programmname"), String)
             End Get
-            Set(ByVal value As String)
-                Me("Programmname") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("2.0")> _
-        Public Property Programmversion() As String
+        Public ReadOnly Property Programmversion() As String
             Get
                 Return CType(Me("Programmversion"), String)
             End Get
-            Set(ByVal value As String)
-                Me("Programmversion") = value
-            End Set
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(), _
@@ -637,16 +631,13 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("http://www.vendor.example/download/")> _
-        Public Property UpdateServer() As String
+        Public ReadOnly Property UpdateServer() As String
             Get
                 Return CType(Me("UpdateServer"), String)
             End Get
-            Set(ByVal value As String)
-                Me("UpdateServer") = value
-            End Set
         End Property
     End Class
 End Namespace
