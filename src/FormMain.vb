@@ -195,7 +195,14 @@ Public Class FormMain
         Dim reNr As String = InputBox("Rechnungsnummer:", "Freischaltung", setting.Rechnungsnummer)
         If reNr = "" Then Exit Sub
         Dim key As String = InputBox("Freischaltschlüssel:", "Freischaltung")
-        If prg.Lizenz(reNr, key, ClassSettings.Code) Then
+        Dim gültig As Boolean = False
+        Try
+            gültig = prg.Lizenz(reNr, key, ClassSettings.Code)
+        Catch ex As Exception
+            ' prg.Lizenz builds its MACTripleDES key from the invoice number; a number that does
+            ' not give a key of a valid size throws and counts as refused.
+        End Try
+        If gültig Then
             setting.Rechnungsnummer = reNr
             setting.Key = key
             setting.save()
