@@ -41,6 +41,9 @@ Public Class FormMain
     Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
         If Not geladen Then Exit Sub
         prg.drucken = False
+        ' libgdiplus turns a partial clip wrongly when paint sets PageUnit Millimeter, so the page
+        ' is drawn whole.
+        e.Graphics.ResetClip()
         prg.paint(e.Graphics, Monat)
     End Sub
 
