@@ -5,12 +5,6 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class JobTests
 
-    Private ReadOnly Property Einstellung As SF_FixFotokalender.My.MySettings
-        Get
-            Return SF_FixFotokalender.My.MySettings.Default
-        End Get
-    End Property
-
     ''' <summary>The default instance that the program's own code uses.</summary>
     Private ReadOnly Property FormMain As FormMain
         Get
@@ -32,7 +26,9 @@ Public Class JobTests
     Public Sub Zuruecksetzen()
         Einstellung.Reload()
         ModuleInit.init()
-        prg.mmX = FormMain.CreateGraphics.DpiX / 25.4
+        Using g As Graphics = FormMain.CreateGraphics
+            prg.mmX = g.DpiX / 25.4
+        End Using
         prg.mmY = prg.mmX
     End Sub
 

@@ -4,12 +4,6 @@
 <TestFixture>
 Public Class RegelTests
 
-    Private ReadOnly Property Einstellung As SF_FixFotokalender.My.MySettings
-        Get
-            Return SF_FixFotokalender.My.MySettings.Default
-        End Get
-    End Property
-
     <SetUp>
     Public Sub Zuruecksetzen()
         Einstellung.Reload()
