@@ -135,6 +135,7 @@ Public Class FormMain
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub
@@ -142,6 +143,7 @@ Public Class FormMain
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         prg.vorschau = True
         PrintDocument1.PrinterSettings.PrintRange = Printing.PrintRange.AllPages
+        PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintPreviewDialog1.ShowDialog()
     End Sub
 
@@ -156,6 +158,7 @@ Public Class FormMain
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         prg.drucken = True
         prg.DruckenSeiten += 1
+        e.Graphics.ResetTransform()
         If PrintDocument1.PrinterSettings.PrintRange = Printing.PrintRange.CurrentPage Then
             prg.paint(e.Graphics, Monat)
             e.HasMorePages = False

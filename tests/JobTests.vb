@@ -213,18 +213,34 @@ Public Class JobTests
         Assert.AreEqual(Color.Green.ToArgb, kal(0).FarbeTitel.ToArgb)
     End Sub
 
+    ''' <summary>Hands every page the same Graphics, as Mono's printer controller does.</summary>
+    Private Class EineGraphics
+        Inherits Printing.PrintController
+        Private ReadOnly bild As New Bitmap(100, 100)
+        Public Overrides Function OnStartPage(ByVal document As Printing.PrintDocument, ByVal e As Printing.PrintPageEventArgs) As Graphics
+            Static g As Graphics = Graphics.FromImage(bild)
+            Return g
+        End Function
+    End Class
+
     <Test>
     Public Sub Drucken_ZaehltDieSeitenUndSetztDruckenZurueck()
         Dim gedruckt As Boolean = False
-        Dim beimDrucken As Printing.PrintPageEventHandler = Sub(s, e) gedruckt = gedruckt Or prg.drucken
+        Dim verschiebung As New Collections.Generic.List(Of Single)
+        Dim beimDrucken As Printing.PrintPageEventHandler =
+            Sub(s, e)
+                gedruckt = gedruckt Or prg.drucken
+                verschiebung.Add(e.Graphics.Transform.OffsetX)
+            End Sub
         AddHandler FormMain.PrintDocument1.PrintPage, beimDrucken
         Try
-            FormMain.PrintDocument1.PrintController = New Printing.PreviewPrintController
+            FormMain.PrintDocument1.PrintController = New EineGraphics
             FormMain.PrintDocument1.PrinterSettings.PrintRange = Printing.PrintRange.AllPages
             FormMain.PrintDocument1.Print()
             Assert.AreEqual(12, prg.DruckenSeiten)
             Assert.IsTrue(gedruckt)
             Assert.IsFalse(prg.drucken)
+            Assert.AreEqual(verschiebung(0), verschiebung(1), "Seite 2 liegt nicht wie Seite 1")
         Finally
             RemoveHandler FormMain.PrintDocument1.PrintPage, beimDrucken
         End Try
