@@ -216,9 +216,8 @@ Public Class JobTests
     ''' <summary>Hands every page the same Graphics, as Mono's printer controller does.</summary>
     Private Class EineGraphics
         Inherits Printing.PrintController
-        Private ReadOnly bild As New Bitmap(100, 100)
+        Private ReadOnly g As Graphics = Graphics.FromImage(New Bitmap(100, 100))
         Public Overrides Function OnStartPage(ByVal document As Printing.PrintDocument, ByVal e As Printing.PrintPageEventArgs) As Graphics
-            Static g As Graphics = Graphics.FromImage(bild)
             Return g
         End Function
     End Class
