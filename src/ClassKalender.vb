@@ -490,9 +490,9 @@ Public Class ClassKalender
         If Spalten > 15 And Spalten < 31 Then zeilen = 2
         If Spalten = 7 Then zeilen += 1
 
-        ' IEEERemainder rounds the quotient to the nearest whole number, so the remainder can be
-        ' negative, and then no row is added. For 7 columns, 31 - 4*7 = 3, which adds one row.
-        If Math.IEEERemainder(31, Spalten) > 0 Then zeilen += 1
+        ' Days left over after the full rows take one more row. For 7 columns, 31 - 4*7 = 3,
+        ' which adds one row; for 2 columns, day 16 gets the 16th row.
+        If 31 Mod Spalten > 0 Then zeilen += 1
         tag = 1
         wechsel = False
         ' Width of a two-digit day, used as a fixed offset so the weekday name starts at the same
@@ -616,7 +616,7 @@ Public Class ClassKalender
                     End If
                     ' This is the ISO week, so a Monday from 29 to 31 December can show week 1.
                     gr.DrawString(CStr(ModuleInit.kalender.GetCalendarWeek(New DateTime(kalenderJahr, Monat, tag)).Week), ModuleInit.kal(My.Settings.Index).FontWochennummer, New SolidBrush(FarbeWochennummer), zelle, sft)
-                    If zelle.Width > 10 Then
+                    If sft.Alignment = StringAlignment.Far Then
                         zelle.Width = zelle.Width + 2
                     End If
                 End If
@@ -722,7 +722,7 @@ Public Class ClassKalender
                 zelle.Width = zelle.Width - gr.MeasureString("28", ModuleInit.kal(My.Settings.Index).FontDatumZahl, rec.Size, sft).Width
 
 
-                If ModuleInit.kal(My.Settings.Index).PaintWochentagOben = False Then
+                If ModuleInit.kal(My.Settings.Index).PaintWochentagOben = False Or Spalten <> 7 Then
                     zelle.X = zelle.X + gr.MeasureString("Mo", ModuleInit.kal(My.Settings.Index).FontDatumWochentag, rec.Size, sft).Width
                     zelle.Width = zelle.Width - gr.MeasureString("Mo", ModuleInit.kal(My.Settings.Index).FontDatumWochentag, rec.Size, sft).Width
                 End If

@@ -276,7 +276,7 @@ Public Class ClassPrg
                             If kal(My.Settings.Index).Breite = 0 Then
                                 rec2.X = rec1.X
                             Else
-                                rec2.X = rec2.X + rec1.Width / 2 - rec2.Width / 2
+                                rec2.X = rec2.X - 4 * (rec2.Width + 5)
                             End If
                             rec2.Y = rec2.Y + rec2.Height + 5
                         Next
@@ -395,6 +395,7 @@ Public Class ClassPrg
                 gr.FillRectangle(New SolidBrush(kal(My.Settings.Index).BildFarbeSchatten), r.X + kal(My.Settings.Index).BildSchattenStärke, r.Y + kal(My.Settings.Index).BildSchattenStärke, r.Width, r.Height)
             End If
             gr.DrawImage(bmp, r)
+            bmp.Dispose()
             If kal(My.Settings.Index).BildRahmenStärke > 0 Then
                 gr.DrawRectangle(New Pen(kal(My.Settings.Index).BildFarbeRahmen, kal(My.Settings.Index).BildRahmenStärke), r.X, r.Y, r.Width, r.Height)
             End If
@@ -425,8 +426,9 @@ Public Class ClassPrg
     End Function
 
     Sub Load(ByVal filename As String, ByVal Init As Boolean)
+        Dim file As IO.FileStream = Nothing
         Try
-            Dim file As New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
+            file = New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
             Dim br As New IO.BinaryReader(file)
             Dim intColor As Integer
             Dim version = br.ReadString
@@ -649,6 +651,8 @@ Public Class ClassPrg
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If file IsNot Nothing Then file.Close()
         End Try
     End Sub
 
@@ -882,11 +886,13 @@ Public Class ClassPrg
             Dim newBMP As New Bitmap(CInt(rec.Width), CInt(rec.Width / bildratio), Imaging.PixelFormat.Format24bppRgb)
             Dim g As Graphics = Graphics.FromImage(newBMP)
             g.DrawImage(image, 0, 0, newBMP.Width, newBMP.Height)
+            g.Dispose()
             Return newBMP
         Else  'An der Höhe orientieren
             Dim newBMP As New Bitmap(CInt(rec.Height * bildratio), CInt(rec.Height), Imaging.PixelFormat.Format24bppRgb)
             Dim g As Graphics = Graphics.FromImage(newBMP)
             g.DrawImage(image, 0, 0, newBMP.Width, newBMP.Height)
+            g.Dispose()
             Return newBMP
         End If
 

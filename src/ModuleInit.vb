@@ -74,6 +74,7 @@ Module ModuleInit
                 kal(i6).FarbeDatumSo = Color.Red
                 kal(i6).FarbeTitel = Color.Black
                 kal(i6).FarbeWochennummer = Color.LightGray
+                kal(i6).FarbeWochentag = Color.Black
                 kal(i6).FontBildUnterschrift = New Font("Times New Roman", 8)
                 kal(i6).FontDatumWochentag = New Font("Times New Roman", 8)
                 kal(i6).FontDatumZahl = New Font("Times New Roman", 12)

@@ -16,7 +16,7 @@ Partial Public NotInheritable Class SplashScreen1
             ApplicationTitle.Text = My.Application.Info.Title
         Else
             ' Falls back to the settings value when the assembly has no title.
-            ApplicationTitle.Text = My.Settings.Programmversion
+            ApplicationTitle.Text = My.Settings.Programmname
         End If
 
         ' Replaces the designer text, so its placeholder format is never shown.

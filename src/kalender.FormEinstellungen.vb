@@ -279,7 +279,7 @@ Public Class FormEinstellungen
                 ' differs.
                 e.Graphics.DrawString("31", kal(My.Settings.Index).FontDatumZahl, New SolidBrush(kal(My.Settings.Index).FarbeDatumSo), e.ClipRectangle, Ausrichtung)
             Case 5
-                e.Graphics.DrawString("Mo", kal(My.Settings.Index).fontDatumwochentag, New SolidBrush(kal(My.Settings.Index).FarbeDatum), e.ClipRectangle, Ausrichtung)
+                e.Graphics.DrawString("Mo", kal(My.Settings.Index).fontDatumwochentag, New SolidBrush(kal(My.Settings.Index).FarbeWochentag), e.ClipRectangle, Ausrichtung)
             Case 6
                 e.Graphics.DrawString("Neujahr", kal(My.Settings.Index).FontFeiertag, New SolidBrush(kal(My.Settings.Index).FarbeFeiertag), e.ClipRectangle, Ausrichtung)
             Case 7

@@ -87,6 +87,33 @@ Public Class JobTests
         Assert.Greater(Anzahl(quer, AddressOf Dunkel), 500, "Querformat leer")
         Assert.Greater(Unterschied(hoch, quer), 500)
         Assert.IsTrue(kal(16).Querformat)
+
+        ' Two columns hold days 1 to 16 in the first: day 16 stays inside the grid's rectangle.
+        Einstellung.Index = 0
+        kal(0).Spalten = 2
+        Using bmp As New Bitmap(200, 500), g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            kal(0).paintKalender(g, 1, 2026, New RectangleF(0, 0, 200, 400))
+            Assert.AreEqual(0, Anzahl(bmp.Clone(New Rectangle(0, 403, 200, 97), bmp.PixelFormat), AddressOf Dunkel))
+        End Using
+        ' The heading row of weekday names shows in its default colour.
+        kal(0).Spalten = 7
+        kal(0).PaintWochentagOben = True
+        Using bmp As New Bitmap(280, 300), g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            kal(0).paintKalender(g, 1, 2026, New RectangleF(0, 0, 280, 280))
+            Assert.Greater(Anzahl(bmp.Clone(New Rectangle(0, 0, 280, 8), bmp.PixelFormat), AddressOf Dunkel), 0)
+        End Using
+
+        ' Layout 22 with a set width: rows two and three start where row one does.
+        Einstellung.Index = 21
+        kal(21).Transparenz = 255
+        kal(21).FarbeBox1 = Color.Lime
+        kal(21).FarbeBox2 = Color.Lime
+        Dim gruen As Func(Of Color, Boolean) = Function(c) c.G > 200 And c.R < 60 And c.B < 60
+        Dim ganzeBreite As Integer = Anzahl(Seite(1), gruen)
+        kal(21).Breite = 297 - Einstellung.SeiteRandLinks - Einstellung.SeiteRandRechts - 2 * kal(21).BildRand - 20
+        Assert.That(Anzahl(Seite(1), gruen), [Is].EqualTo(ganzeBreite).Within(5).Percent)
     End Sub
 
     <Test>
@@ -173,6 +200,13 @@ Public Class JobTests
         Assert.AreEqual(Color.Navy.ToArgb, kal(5).FarbeTitel.ToArgb)
         Assert.AreEqual(150, kal(5).Höhe)
         Assert.IsTrue(kal(4).FontTitel.Bold And Not kal(4).FontTitel.Italic)
+
+        ' Init reads only the layouts and skips the rest, appointment colours included.
+        Einstellung.Reload()
+        ModuleInit.init()
+        prg.Load(datei, True)
+        Assert.AreNotEqual("Familienkalender", ClassKalender.Titel)
+        Assert.AreEqual(Color.Navy.ToArgb, kal(5).FarbeTitel.ToArgb)
     End Sub
 
     ''' <summary>
@@ -272,6 +306,7 @@ Public Class JobTests
             .WorkingDirectory = ordner, .UseShellExecute = False, .RedirectStandardError = True}
         server.Start()
         Try
+            Assert.That(Einstellung.UpdateServer, Does.StartWith("https://"), "ausgeliefert über HTTPS")
             Einstellung("UpdateServer") = "http://127.0.0.1:" & port & "/"
             Dim ok As Boolean = False
             For i As Integer = 1 To 50

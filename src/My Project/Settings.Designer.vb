@@ -633,7 +633,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://www.vendor.example/download/")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.vendor.example/download/")> _
         Public ReadOnly Property UpdateServer() As String
             Get
                 Return CType(Me("UpdateServer"), String)
