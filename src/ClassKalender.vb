@@ -24,17 +24,14 @@ Public Class ClassKalender
     ''' <summary>
     ''' The per-day tables are indexed (month, day), with 1..12 and 1..31 used by the code here.
     ''' </summary>
-    Private Shared feld1(12, 50) As String
-    Private Shared feld2(12, 50) As String
-    Private Shared feld3(12, 50) As String
-    Private Shared feld4(12) As Integer
-    Private Shared feld5(12, 50) As System.Drawing.Color
+    Private Shared _termin(12, 50) As String
+    Private Shared _terminFarbeHintergrund(12, 50) As System.Drawing.Color
     Public Shared Property jahr As Integer
         Get
-            Return share3
+            Return _jahr
         End Get
         Set(Value As Integer)
-            share3 = Value
+            _jahr = Value
         End Set
     End Property
     ''' <summary>
@@ -43,10 +40,10 @@ Public Class ClassKalender
     ''' </summary>
     Public Shared Property termin(ByVal monat As Integer, ByVal tag As Integer) As String
         Get
-            Return feld2(monat, tag)
+            Return _termin(monat, tag)
         End Get
         Set(ByVal Value As String)
-            feld2(monat, tag) = Value
+            _termin(monat, tag) = Value
         End Set
     End Property
 
@@ -55,411 +52,406 @@ Public Class ClassKalender
     Public Shared imageMonat(12) As Bitmap
     Public Shared Property terminFarbeHintergrund(ByVal monat As Integer, ByVal tag As Integer) As Drawing.Color
         Get
-            Return feld5(monat, tag)
+            Return _terminFarbeHintergrund(monat, tag)
         End Get
         Set(ByVal Value As Drawing.Color)
-            feld5(monat, tag) = Value
+            _terminFarbeHintergrund(monat, tag) = Value
         End Set
     End Property
     Public Shared Titel As String
     Public Shared Fußzeile As String
     Public Property BildRand As Single
         Get
-            Return i1
+            Return _bildRand
         End Get
         Set(ByVal Value As Single)
-            i1 = Value
+            _bildRand = Value
         End Set
     End Property
     Public Property RahmenStärke As Single
         Get
-            Return i2
+            Return _rahmenStärke
         End Get
         Set(ByVal Value As Single)
-            i2 = Value
+            _rahmenStärke = Value
         End Set
     End Property
     Public Property BildRahmenStärke As Single
         Get
-            Return i3
+            Return _bildRahmenStärke
         End Get
         Set(ByVal Value As Single)
-            i3 = Value
+            _bildRahmenStärke = Value
         End Set
     End Property
     Public Property BildSchattenStärke As Single
         Get
-            Return i4
+            Return _bildSchattenStärke
         End Get
         Set(ByVal Value As Single)
-            i4 = Value
+            _bildSchattenStärke = Value
         End Set
     End Property
     Public Property SchattenStärke As Single
         Get
-            Return i5
+            Return _schattenStärke
         End Get
         Set(ByVal Value As Single)
-            i5 = Value
+            _schattenStärke = Value
         End Set
     End Property
     Public Property Transparenz As Single
         Get
-            Return i6
+            Return _transparenz
         End Get
         Set(ByVal Value As Single)
-            i6 = Value
+            _transparenz = Value
         End Set
     End Property
     Public Property Spalten As Single
         Get
-            Return i7
+            Return _spalten
         End Get
         Set(ByVal Value As Single)
-            i7 = Value
+            _spalten = Value
         End Set
     End Property
     Public Property Höhe As Single
         Get
-            Return i8
+            Return _höhe
         End Get
         Set(ByVal Value As Single)
-            i8 = Value
+            _höhe = Value
         End Set
     End Property
     Public Property Breite As Single
         Get
-            Return i9
+            Return _breite
         End Get
         Set(ByVal Value As Single)
-            i9 = Value
+            _breite = Value
         End Set
     End Property
     Public Property Seitenanzahl As Single
         Get
-            Return i10
+            Return _seitenanzahl
         End Get
         Set(ByVal Value As Single)
-            i10 = Value
+            _seitenanzahl = Value
         End Set
     End Property
     Public Property PaintTerminText As Boolean
         Get
-            Return b1
+            Return _paintTerminText
         End Get
         Set(ByVal Value As Boolean)
-            b1 = Value
+            _paintTerminText = Value
         End Set
     End Property
     Public Property PaintMonat As Boolean
         Get
-            Return b2
+            Return _paintMonat
         End Get
         Set(ByVal Value As Boolean)
-            b2 = Value
+            _paintMonat = Value
         End Set
     End Property
     Public Property PaintWochentagOben As Boolean
         Get
-            Return b3
+            Return _paintWochentagOben
         End Get
         Set(ByVal Value As Boolean)
-            b3 = Value
+            _paintWochentagOben = Value
         End Set
     End Property
     Public Property Querformat As Boolean
         Get
-            Return b4
+            Return _querformat
         End Get
         Set(ByVal Value As Boolean)
-            b4 = Value
+            _querformat = Value
         End Set
     End Property
     Public Property FontTitel As Font
         Get
-            Return f1
+            Return _fontTitel
         End Get
         Set(ByVal Value As Font)
-            f1 = Value
+            _fontTitel = Value
         End Set
     End Property
     Public Property FontMonat As Font
         Get
-            Return f2
+            Return _fontMonat
         End Get
         Set(ByVal Value As Font)
-            f2 = Value
+            _fontMonat = Value
         End Set
     End Property
     Public Property FontDatumZahl As Font
         Get
-            Return f3
+            Return _fontDatumZahl
         End Get
         Set(ByVal Value As Font)
-            f3 = Value
+            _fontDatumZahl = Value
         End Set
     End Property
     Public Property FontDatumWochentag As Font
         Get
-            Return f4
+            Return _fontDatumWochentag
         End Get
         Set(ByVal Value As Font)
-            f4 = Value
+            _fontDatumWochentag = Value
         End Set
     End Property
 
     Public Property FontFeiertag As Font
         Get
-            Return f5
+            Return _fontFeiertag
         End Get
         Set(ByVal Value As Font)
-            f5 = Value
+            _fontFeiertag = Value
         End Set
     End Property
     Public Property FontTermin As Font
         Get
-            Return f6
+            Return _fontTermin
         End Get
         Set(ByVal Value As Font)
-            f6 = Value
+            _fontTermin = Value
         End Set
     End Property
     Public Property FontBildUnterschrift As Font
         Get
-            Return f7
+            Return _fontBildUnterschrift
         End Get
         Set(ByVal Value As Font)
-            f7 = Value
+            _fontBildUnterschrift = Value
         End Set
     End Property
     Public Property FontFußzeile As Font
         Get
-            Return f8
+            Return _fontFußzeile
         End Get
         Set(ByVal Value As Font)
-            f8 = Value
+            _fontFußzeile = Value
         End Set
     End Property
     Public Property FontWochennummer As Font
         Get
-            Return f9
+            Return _fontWochennummer
         End Get
         Set(ByVal Value As Font)
-            f9 = Value
+            _fontWochennummer = Value
         End Set
     End Property
 
     Public Property FarbeTitel As Drawing.Color
         Get
-            Return c1
+            Return _farbeTitel
         End Get
         Set(ByVal Value As Drawing.Color)
-            c1 = Value
+            _farbeTitel = Value
         End Set
     End Property
     Public Property FarbeMonat As Drawing.Color
         Get
-            Return c2
+            Return _farbeMonat
         End Get
         Set(ByVal Value As Drawing.Color)
-            c2 = Value
+            _farbeMonat = Value
         End Set
     End Property
     Public Property FarbeDatum As Drawing.Color
         Get
-            Return c3
+            Return _farbeDatum
         End Get
         Set(ByVal Value As Drawing.Color)
-            c3 = Value
+            _farbeDatum = Value
         End Set
     End Property
     Public Property FarbeDatumSo As Drawing.Color
         Get
-            Return c4
+            Return _farbeDatumSo
         End Get
         Set(ByVal Value As Drawing.Color)
-            c4 = Value
+            _farbeDatumSo = Value
         End Set
     End Property
     Public Property FarbeFeiertag As Drawing.Color
         Get
-            Return c5
+            Return _farbeFeiertag
         End Get
         Set(ByVal Value As Drawing.Color)
-            c5 = Value
+            _farbeFeiertag = Value
         End Set
     End Property
     Public Property FarbeTermin As Drawing.Color
         Get
-            Return c6
+            Return _farbeTermin
         End Get
         Set(ByVal Value As Drawing.Color)
-            c6 = Value
+            _farbeTermin = Value
         End Set
     End Property
     Public Property FarbeBildUnterschrift As Drawing.Color
         Get
-            Return c7
+            Return _farbeBildUnterschrift
         End Get
         Set(ByVal Value As Drawing.Color)
-            c7 = Value
+            _farbeBildUnterschrift = Value
         End Set
     End Property
     Public Property FarbeFußzeile As Drawing.Color
         Get
-            Return c8
+            Return _farbeFußzeile
         End Get
         Set(ByVal Value As Drawing.Color)
-            c8 = Value
+            _farbeFußzeile = Value
         End Set
     End Property
     Public Property BildFarbeRahmen As Drawing.Color
         Get
-            Return c9
+            Return _bildFarbeRahmen
         End Get
         Set(ByVal Value As Drawing.Color)
-            c9 = Value
+            _bildFarbeRahmen = Value
         End Set
     End Property
     Public Property BildFarbeSchatten As Drawing.Color
         Get
-            Return c10
+            Return _bildFarbeSchatten
         End Get
         Set(ByVal Value As Drawing.Color)
-            c10 = Value
+            _bildFarbeSchatten = Value
         End Set
     End Property
     Public Property FarbeRahmen As Drawing.Color
         Get
-            Return c11
+            Return _farbeRahmen
         End Get
         Set(ByVal Value As Drawing.Color)
-            c11 = Value
+            _farbeRahmen = Value
         End Set
     End Property
     Public Property FarbeSchatten As Drawing.Color
         Get
-            Return c12
+            Return _farbeSchatten
         End Get
         Set(ByVal Value As Drawing.Color)
-            c12 = Value
+            _farbeSchatten = Value
         End Set
     End Property
     Public Property FarbeBox1 As Drawing.Color
         Get
-            Return c13
+            Return _farbeBox1
         End Get
         Set(ByVal Value As Drawing.Color)
-            c13 = Value
+            _farbeBox1 = Value
         End Set
     End Property
     Public Property FarbeBox2 As Drawing.Color
         Get
-            Return c14
+            Return _farbeBox2
         End Get
         Set(ByVal Value As Drawing.Color)
-            c14 = Value
+            _farbeBox2 = Value
         End Set
     End Property
     Public Property FarbeBoxSonntag As Drawing.Color
         Get
-            Return c15
+            Return _farbeBoxSonntag
         End Get
         Set(ByVal Value As Drawing.Color)
-            c15 = Value
+            _farbeBoxSonntag = Value
         End Set
     End Property
     Public Property FarbeBoxTermin As Drawing.Color
         Get
-            Return c16
+            Return _farbeBoxTermin
         End Get
         Set(ByVal Value As Drawing.Color)
-            c16 = Value
+            _farbeBoxTermin = Value
         End Set
     End Property
     Public Property FarbeWochentag As Drawing.Color
         Get
-            Return c17
+            Return _farbeWochentag
         End Get
         Set(ByVal Value As Drawing.Color)
-            c17 = Value
+            _farbeWochentag = Value
         End Set
     End Property
     Public Property FarbeBoxSa As Drawing.Color
         Get
-            Return c18
+            Return _farbeBoxSa
         End Get
         Set(ByVal Value As Drawing.Color)
-            c18 = Value
+            _farbeBoxSa = Value
         End Set
     End Property
     Public Property FarbeDatumSa As Drawing.Color
         Get
-            Return c19
+            Return _farbeDatumSa
         End Get
         Set(ByVal Value As Drawing.Color)
-            c19 = Value
+            _farbeDatumSa = Value
         End Set
     End Property
     Public Property FarbeWochennummer As Drawing.Color
         Get
-            Return c20
+            Return _farbeWochennummer
         End Get
         Set(ByVal Value As Drawing.Color)
-            c20 = Value
+            _farbeWochennummer = Value
         End Set
     End Property
 
-    Private i1 As Single
-    Private i2 As Single
-    Private i3 As Single
-    Private i4 As Single
-    Private i5 As Single
-    Private i6 As Single
-    Private i7 As Single
-    Private i8 As Single
-    Private i9 As Single
-    Private i10 As Single
-    Private b1 As Boolean
-    Private b2 As Boolean
-    Private b3 As Boolean
-    Private b4 As Boolean
-    Private b5 As Boolean
-    Private b6 As Boolean
-    Private b7 As Boolean
-    Private f1 As System.Drawing.Font
-    Private f2 As System.Drawing.Font
-    Private f3 As System.Drawing.Font
-    Private f4 As System.Drawing.Font
-    Private f5 As System.Drawing.Font
-    Private f6 As System.Drawing.Font
-    Private f7 As System.Drawing.Font
-    Private f8 As System.Drawing.Font
-    Private f9 As System.Drawing.Font
+    Private _bildRand As Single
+    Private _rahmenStärke As Single
+    Private _bildRahmenStärke As Single
+    Private _bildSchattenStärke As Single
+    Private _schattenStärke As Single
+    Private _transparenz As Single
+    Private _spalten As Single
+    Private _höhe As Single
+    Private _breite As Single
+    Private _seitenanzahl As Single
+    Private _paintTerminText As Boolean
+    Private _paintMonat As Boolean
+    Private _paintWochentagOben As Boolean
+    Private _querformat As Boolean
+    Private _fontTitel As System.Drawing.Font
+    Private _fontMonat As System.Drawing.Font
+    Private _fontDatumZahl As System.Drawing.Font
+    Private _fontDatumWochentag As System.Drawing.Font
+    Private _fontFeiertag As System.Drawing.Font
+    Private _fontTermin As System.Drawing.Font
+    Private _fontBildUnterschrift As System.Drawing.Font
+    Private _fontFußzeile As System.Drawing.Font
+    Private _fontWochennummer As System.Drawing.Font
 
-    Private c1 As Drawing.Color
-    Private c2 As Drawing.Color
-    Private c3 As Drawing.Color
-    Private c4 As System.Drawing.Color
-    Private c5 As System.Drawing.Color
-    Private c6 As System.Drawing.Color
-    Private c7 As System.Drawing.Color
-    Private c8 As System.Drawing.Color
-    Private c9 As System.Drawing.Color
-    Private c10 As System.Drawing.Color
-    Private c11 As System.Drawing.Color
-    Private c12 As System.Drawing.Color
-    Private c13 As System.Drawing.Color
-    Private c14 As System.Drawing.Color
-    Private c15 As System.Drawing.Color
-    Private c16 As System.Drawing.Color
-    Private c17 As System.Drawing.Color
-    Private c18 As System.Drawing.Color
-    Private c19 As System.Drawing.Color
-    Private c20 As System.Drawing.Color
-    Private Shared share1 As Integer
-    Private Shared share2 As Integer
-    Private Shared share3 As Integer
+    Private _farbeTitel As Drawing.Color
+    Private _farbeMonat As Drawing.Color
+    Private _farbeDatum As Drawing.Color
+    Private _farbeDatumSo As System.Drawing.Color
+    Private _farbeFeiertag As System.Drawing.Color
+    Private _farbeTermin As System.Drawing.Color
+    Private _farbeBildUnterschrift As System.Drawing.Color
+    Private _farbeFußzeile As System.Drawing.Color
+    Private _bildFarbeRahmen As System.Drawing.Color
+    Private _bildFarbeSchatten As System.Drawing.Color
+    Private _farbeRahmen As System.Drawing.Color
+    Private _farbeSchatten As System.Drawing.Color
+    Private _farbeBox1 As System.Drawing.Color
+    Private _farbeBox2 As System.Drawing.Color
+    Private _farbeBoxSonntag As System.Drawing.Color
+    Private _farbeBoxTermin As System.Drawing.Color
+    Private _farbeWochentag As System.Drawing.Color
+    Private _farbeBoxSa As System.Drawing.Color
+    Private _farbeDatumSa As System.Drawing.Color
+    Private _farbeWochennummer As System.Drawing.Color
+    Private Shared _jahr As Integer
 
     ''' <summary>
     ''' Draws one month into rec. Monat must be 1..12, since it builds dates with it and indexes the
@@ -478,7 +470,6 @@ Public Class ClassKalender
         Dim zeilenHöhe, posX, posY As Decimal
         Dim zelle, datumRect As RectangleF
         Dim tag As Integer
-        Dim feiertag As String
         Dim wechsel As Boolean
         Dim zahlBreite As Single
 
@@ -573,8 +564,6 @@ Public Class ClassKalender
             ' alternating by row. Unset entries in terminFarbeHintergrund hold the default Color,
             ' with ToArgb 0, and fall through.
             If My.Settings.TermineAnzeigen And terminFarbeHintergrund(Monat, tag).ToArgb <> 0 And terminFarbeHintergrund(Monat, tag).A > 0 Then
-                Dim argb As Integer = terminFarbeHintergrund(Monat, tag).ToArgb
-
                 gr.FillRectangle(New SolidBrush(Color.FromArgb(Transparenz, terminFarbeHintergrund(Monat, tag))), zelle)
             Else
                 ' A white FarbeBoxTermin or FarbeBoxSonntag counts as switched off and passes the
@@ -696,7 +685,6 @@ Public Class ClassKalender
                     sft.LineAlignment = StringAlignment.Near
                 End If
 
-                feiertag = GetFeiertag(kalenderJahr, Monat, tag)
                 If GetFeiertag(kalenderJahr, Monat, tag) <> "" Then
                     ' A half holiday's name is shown only with FeiertageDeaktivAnzeigen, and then
                     ' in the plain date colour; a full holiday uses FarbeFeiertag.
@@ -763,8 +751,7 @@ Public Class ClassKalender
     End Function
     Sub SetFeiertage(ByVal jahr As Integer)
         Dim monat As Integer
-        Dim tag, d As Integer
-        Dim ze As String = ""
+        Dim tag As Integer
         Dim ostern As DateTime = GetEasterDate(jahr)
         ' The whole table is cleared and rebuilt for the given year on every call, so entries
         ' written elsewhere into prg.Feiertag or prg.Halbfeiertag do not survive a repaint.
@@ -960,59 +947,59 @@ Public Class ClassKalender
     ''' numbers, so the two-letter codes must stay as they are.
     ''' </summary>
     Function GetWochentag(ByVal jahr As Integer, ByVal monat As Integer, ByVal tag As Integer) As String
-        Dim dummy As String = "" 'zur Namensgebung wird die Zahl des Dayofweek um eins erhöht.
+        Dim wochentag As String = "" 'zur Namensgebung wird die Zahl des Dayofweek um eins erhöht.
         Select Case Weekday(New DateTime(jahr, monat, tag))
             Case 1
-                dummy = "So"
+                wochentag = "So"
             Case 2
-                dummy = "Mo"
+                wochentag = "Mo"
             Case 3
-                dummy = "Di"
+                wochentag = "Di"
             Case 4
-                dummy = "Mi"
+                wochentag = "Mi"
             Case 5
-                dummy = "Do"
+                wochentag = "Do"
             Case 6
-                dummy = "Fr"
+                wochentag = "Fr"
             Case 7
-                dummy = "Sa"
+                wochentag = "Sa"
 
         End Select
-        Return dummy
+        Return wochentag
     End Function
     ''' <summary>
     ''' Returns an empty string for a month outside 1..12.
     ''' </summary>
     Function getMonat(ByVal Monat As Integer) As String
-        Dim dummy As String = ""
+        Dim monatsname As String = ""
         Select Case Monat
             Case 1
-                dummy = "Januar"
+                monatsname = "Januar"
             Case 2
-                dummy = "Februar"
+                monatsname = "Februar"
             Case 3
-                dummy = "März"
+                monatsname = "März"
             Case 4
-                dummy = "April"
+                monatsname = "April"
             Case 5
-                dummy = "Mai"
+                monatsname = "Mai"
             Case 6
-                dummy = "Juni"
+                monatsname = "Juni"
             Case 7
-                dummy = "Juli"
+                monatsname = "Juli"
             Case 8
-                dummy = "August"
+                monatsname = "August"
             Case 9
-                dummy = "September"
+                monatsname = "September"
             Case 10
-                dummy = "Oktober"
+                monatsname = "Oktober"
             Case 11
-                dummy = "November"
+                monatsname = "November"
             Case 12
-                dummy = "Dezember"
+                monatsname = "Dezember"
 
         End Select
-        Return dummy
+        Return monatsname
     End Function	'getMonat
 
     Public Shared Function GetDayOfWeek(ByVal [date] As DateTime) As Integer
