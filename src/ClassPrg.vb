@@ -19,8 +19,9 @@ Public Class ClassPrg
     Public Feiertag(12, 31) As String, Halbfeiertag(12, 31) As Boolean
     Public DruckenSeiten As Integer
     Public Texteingabesteuerung As Integer
-    Private i1, i2 As Single
-    Private bool1, bool2, bool3, bool4, bool5 As Boolean
+    Private _mmX, _mmY As Single
+    Private _drucken, _vorschau As Boolean
+    Private bool3 As Boolean
     Public rec(31, 12) As RectangleF
 
     Public recBildStandardgröße As RectangleF
@@ -35,37 +36,37 @@ Public Class ClassPrg
 
     Public Property mmX() As Single
         Get
-            Return i1
+            Return _mmX
         End Get
         Set(ByVal value As Single)
-            i1 = value
+            _mmX = value
         End Set
     End Property
 
     Public Property mmY() As Single
         Get
-            Return i2
+            Return _mmY
         End Get
         Set(ByVal value As Single)
-            i2 = value
+            _mmY = value
         End Set
     End Property
 
     Public Property drucken() As Boolean
         Get
-            Return bool1
+            Return _drucken
         End Get
         Set(ByVal value As Boolean)
-            bool1 = value
+            _drucken = value
         End Set
     End Property
 
     Public Property vorschau() As Boolean
         Get
-            Return bool2
+            Return _vorschau
         End Get
         Set(ByVal value As Boolean)
-            bool2 = value
+            _vorschau = value
         End Set
     End Property
 
@@ -336,7 +337,7 @@ Public Class ClassPrg
     End Sub
 
     Sub addPath(ByVal pfad As Drawing2D.GraphicsPath)
-        ReDim Preserve pfade(pfade.GetUpperBound(0) + 1) : pfade(pfade.GetUpperBound(0)) = New Drawing2D.GraphicsPath : pfade(pfade.GetUpperBound(0)) = pfad.Clone
+        ReDim Preserve pfade(pfade.GetUpperBound(0) + 1) : pfade(pfade.GetUpperBound(0)) = pfad.Clone
     End Sub
 
     Function Lizenz(ByVal ReNr As String, ByVal Key As String, ByVal Code As String) As Boolean
@@ -366,7 +367,6 @@ Public Class ClassPrg
     Public Function paintBild(ByVal gr As Graphics, ByVal rec As RectangleF, ByVal Monat As Integer) As RectangleF
         Dim r As New RectangleF
         Dim sf As New StringFormat
-        Dim temp As String = ""
         sf.Alignment = StringAlignment.Center
 
         rec.X = rec.X + kal(My.Settings.Index).BildRand
@@ -374,9 +374,9 @@ Public Class ClassPrg
         rec.Width = rec.Width - kal(My.Settings.Index).BildRand * 2
         rec.Height = rec.Height - kal(My.Settings.Index).BildRand * 2
 
-        temp = ClassKalender.BildFile(Monat)
-        If System.IO.File.Exists(temp) Then
-            Dim bmp As New Bitmap(temp)
+        Dim bildDatei As String = ClassKalender.BildFile(Monat)
+        If System.IO.File.Exists(bildDatei) Then
+            Dim bmp As New Bitmap(bildDatei)
             Dim f As Single = bmp.Width / bmp.Height
 
             r.X = rec.X
@@ -780,11 +780,9 @@ Public Class ClassPrg
     End Sub
 
     Sub LoadLeer(ByVal b As IO.BinaryReader)
-        Dim l As Int32
-        l = b.ReadInt32
-        Dim s As String
-        s = b.ReadString
-        Dim c As Decimal = b.ReadDecimal
+        b.ReadInt32()
+        b.ReadString()
+        b.ReadDecimal()
         LoadFont(b)
         LoadFont(b)
         LoadFont(b)
@@ -795,36 +793,36 @@ Public Class ClassPrg
         LoadFont(b)
         LoadFont(b)
         LoadFont(b)
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        c = b.ReadDecimal
-        c = b.ReadDecimal
-        l = b.ReadInt32
-        c = b.ReadDecimal
-        c = b.ReadDecimal
-        Dim h = b.ReadBoolean
-        c = b.ReadDecimal
-        h = b.ReadBoolean
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        l = b.ReadInt32
-        c = b.ReadDecimal
-        c = b.ReadDecimal
-        c = b.ReadDecimal
-        c = b.ReadDecimal
-        h = b.ReadBoolean
-        h = b.ReadBoolean
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadDecimal()
+        b.ReadDecimal()
+        b.ReadInt32()
+        b.ReadDecimal()
+        b.ReadDecimal()
+        b.ReadBoolean()
+        b.ReadDecimal()
+        b.ReadBoolean()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadInt32()
+        b.ReadDecimal()
+        b.ReadDecimal()
+        b.ReadDecimal()
+        b.ReadDecimal()
+        b.ReadBoolean()
+        b.ReadBoolean()
     End Sub
 
     Sub WriteFont(ByVal b As IO.BinaryWriter, ByVal font As Font)
@@ -837,19 +835,18 @@ Public Class ClassPrg
     End Sub
 
     Function LoadFont(ByVal b As IO.BinaryReader) As Font
-        Dim s As String = b.ReadString
-        Dim f As Single = b.ReadSingle
-        Dim bb As Boolean = b.ReadBoolean
-        Dim c As Boolean = b.ReadBoolean
-        Dim u As Boolean = b.ReadBoolean
-        Dim d As Boolean = b.ReadBoolean
+        Dim schriftname As String = b.ReadString
+        Dim größe As Single = b.ReadSingle
+        Dim fett As Boolean = b.ReadBoolean
+        Dim kursiv As Boolean = b.ReadBoolean
+        Dim unterstrichen As Boolean = b.ReadBoolean
+        Dim durchgestrichen As Boolean = b.ReadBoolean
         Dim fs As FontStyle
-        If bb = True Then fs += FontStyle.Bold
-        If c = True Then fs += FontStyle.Italic
-        If d = True Then fs += FontStyle.Strikeout
-        If u = True Then fs += FontStyle.Underline
-        Dim font As New Font(s, f, fs)
-        Return font
+        If fett = True Then fs += FontStyle.Bold
+        If kursiv = True Then fs += FontStyle.Italic
+        If durchgestrichen = True Then fs += FontStyle.Strikeout
+        If unterstrichen = True Then fs += FontStyle.Underline
+        Return New Font(schriftname, größe, fs)
     End Function
 
     Function FarbeHeller(ByVal farbe As Color, ByVal stärke As Integer) As Color
@@ -859,8 +856,7 @@ Public Class ClassPrg
         If g < 0 Then g = 0
         Dim b As Integer = farbe.B + stärke : If b > 255 Then b = 255
         If b < 0 Then b = 0
-        Dim f As Color = Color.FromArgb(r, g, b)
-        Return f
+        Return Color.FromArgb(r, g, b)
     End Function
 
 
@@ -881,7 +877,6 @@ Public Class ClassPrg
     Function bildVerkleinernAufStandardgröße(ByVal image As Bitmap, ByVal rec As RectangleF) As Bitmap
         Dim bildratio As Single = (image.Width / image.Height)
         Dim recratio As Single = rec.Width / rec.Height
-        Dim breiteneu As Single = (rec.Width / bildratio)
         If bildratio > recratio Then  'An der Breite orientieren
             Dim newBMP As New Bitmap(CInt(rec.Width), CInt(rec.Width / bildratio), Imaging.PixelFormat.Format24bppRgb)
             Dim g As Graphics = Graphics.FromImage(newBMP)
