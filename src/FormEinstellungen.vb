@@ -279,7 +279,7 @@ Public Class FormEinstellungen
                 ' differs.
                 e.Graphics.DrawString("31", kal(My.Settings.Index).FontDatumZahl, New SolidBrush(kal(My.Settings.Index).FarbeDatumSo), e.ClipRectangle, Ausrichtung)
             Case 5
-                e.Graphics.DrawString("Mo", kal(My.Settings.Index).fontDatumwochentag, New SolidBrush(kal(My.Settings.Index).FarbeWochentag), e.ClipRectangle, Ausrichtung)
+                e.Graphics.DrawString("Mo", kal(My.Settings.Index).FontDatumWochentag, New SolidBrush(kal(My.Settings.Index).FarbeWochentag), e.ClipRectangle, Ausrichtung)
             Case 6
                 e.Graphics.DrawString("Neujahr", kal(My.Settings.Index).FontFeiertag, New SolidBrush(kal(My.Settings.Index).FarbeFeiertag), e.ClipRectangle, Ausrichtung)
             Case 7
@@ -344,10 +344,10 @@ Public Class FormEinstellungen
 
                 End If
             Case 5          ' Datumsbezeichnung
-                FontDialog1.Font = kal(My.Settings.Index).fontDatumwochentag
+                FontDialog1.Font = kal(My.Settings.Index).FontDatumWochentag
                 If FontDialog1.ShowDialog() = DialogResult.OK Then
 
-                    kal(My.Settings.Index).fontDatumwochentag = FontDialog1.Font
+                    kal(My.Settings.Index).FontDatumWochentag = FontDialog1.Font
 
                 End If
             Case 6          ' Feiertag

@@ -78,7 +78,6 @@ Module ModuleInit
                 kal(i6).FontBildUnterschrift = New Font("Times New Roman", 8)
                 kal(i6).FontDatumWochentag = New Font("Times New Roman", 8)
                 kal(i6).FontDatumZahl = New Font("Times New Roman", 12)
-                kal(i6).FontDatumWochentag = New Font("Times New Roman", 8)
                 kal(i6).FontFeiertag = New Font("Times New Roman", 8)
                 kal(i6).FontFußzeile = New Font("Times New Roman", 8)
                 kal(i6).FontMonat = New Font("Times New Roman", 14, FontStyle.Bold)
